@@ -207,8 +207,8 @@ Partial Public Class Start
         Public tabbrch As New List(Of MaStructurebrcht)
         Public tabElementRegard As New List(Of MaStructureElementRegard)
         ''' <summary>
-        ''' The five tab_ series are never saved. After loading they are empty lists, not Nothing,
-        ''' because the field initializers run when the object is built.
+        ''' The five tab_ series are saved and loaded through the tab_…Xml string properties of
+        ''' Start.4.vb. They start as empty lists, so a new or loaded test never holds Nothing.
         ''' </summary>
         <XmlIgnore> Public tab_pressurisation As New List(Of Double)
         <XmlIgnore> Public tab_stabilisation As New List(Of Double)

@@ -19,11 +19,6 @@ Partial Public Class Start
         ''' The serializer skips these lists. Each one is saved and loaded only through the string
         ''' property below that has the same element name.
         ''' </summary>
-        <Xml.Serialization.XmlIgnore()> Public tab_pressurisation As List(Of Double)
-        <Xml.Serialization.XmlIgnore()> Public tab_stabilisation As List(Of Double)
-        <Xml.Serialization.XmlIgnore()> Public tab_descentePtest As List(Of Double)
-        <Xml.Serialization.XmlIgnore()> Public tab_pression As List(Of Double)
-        <Xml.Serialization.XmlIgnore()> Public tab_depressurisation As List(Of Double)
 
         <Xml.Serialization.XmlElement("tab_pressurisation")>
         Public Property tab_pressurisationXml As String
