@@ -279,9 +279,6 @@ Partial Class Start
         Me.TabPage2.SuspendLayout()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ContextMenuStrip1.SuspendLayout()
-        CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataTable1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataTable2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TableLayoutPanel2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.TableLayoutPanel1.SuspendLayout()
@@ -303,6 +300,57 @@ Partial Class Start
         Me.StatusStrip1.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'DataSet1
+        '
+        Me.DataSet1.DataSetName = "NewDataSet"
+        Me.DataSet1.Tables.AddRange(New System.Data.DataTable() {Me.DataTable1, Me.DataTable2})
+        '
+        'DataTable1
+        '
+        Me.DataTable1.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn1, Me.DataColumn2, Me.DataColumn3, Me.DataColumn4})
+        Me.DataTable1.TableName = "Table1"
+        '
+        'DataColumn1
+        '
+        Me.DataColumn1.ColumnName = "Column1"
+        '
+        'DataColumn2
+        '
+        Me.DataColumn2.ColumnName = "Column2"
+        '
+        'DataColumn3
+        '
+        Me.DataColumn3.ColumnName = "Column3"
+        '
+        'DataColumn4
+        '
+        Me.DataColumn4.ColumnName = "Column4"
+        '
+        'DataTable2
+        '
+        Me.DataTable2.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn5, Me.DataColumn6, Me.DataColumn7, Me.DataColumn8, Me.DataColumn9})
+        Me.DataTable2.TableName = "Table2"
+        '
+        'DataColumn5
+        '
+        Me.DataColumn5.ColumnName = "Column1"
+        '
+        'DataColumn6
+        '
+        Me.DataColumn6.ColumnName = "Column2"
+        '
+        'DataColumn7
+        '
+        Me.DataColumn7.ColumnName = "Column3"
+        '
+        'DataColumn8
+        '
+        Me.DataColumn8.ColumnName = "Column4"
+        '
+        'DataColumn9
+        '
+        Me.DataColumn9.ColumnName = "Column5"
         '
         'SplitContainer1
         '
@@ -782,57 +830,6 @@ Partial Class Start
         '
         Me.RelancerLeTestToolStripMenuItem.Name = "RelancerLeTestToolStripMenuItem"
         resources.ApplyResources(Me.RelancerLeTestToolStripMenuItem, "RelancerLeTestToolStripMenuItem")
-        '
-        'DataSet1
-        '
-        Me.DataSet1.DataSetName = "NewDataSet"
-        Me.DataSet1.Tables.AddRange(New System.Data.DataTable() {Me.DataTable1, Me.DataTable2})
-        '
-        'DataTable1
-        '
-        Me.DataTable1.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn1, Me.DataColumn2, Me.DataColumn3, Me.DataColumn4})
-        Me.DataTable1.TableName = "Table1"
-        '
-        'DataColumn1
-        '
-        Me.DataColumn1.ColumnName = "Column1"
-        '
-        'DataColumn2
-        '
-        Me.DataColumn2.ColumnName = "Column2"
-        '
-        'DataColumn3
-        '
-        Me.DataColumn3.ColumnName = "Column3"
-        '
-        'DataColumn4
-        '
-        Me.DataColumn4.ColumnName = "Column4"
-        '
-        'DataTable2
-        '
-        Me.DataTable2.Columns.AddRange(New System.Data.DataColumn() {Me.DataColumn5, Me.DataColumn6, Me.DataColumn7, Me.DataColumn8, Me.DataColumn9})
-        Me.DataTable2.TableName = "Table2"
-        '
-        'DataColumn5
-        '
-        Me.DataColumn5.ColumnName = "Column1"
-        '
-        'DataColumn6
-        '
-        Me.DataColumn6.ColumnName = "Column2"
-        '
-        'DataColumn7
-        '
-        Me.DataColumn7.ColumnName = "Column3"
-        '
-        'DataColumn8
-        '
-        Me.DataColumn8.ColumnName = "Column4"
-        '
-        'DataColumn9
-        '
-        Me.DataColumn9.ColumnName = "Column5"
         '
         'TableLayoutPanel2
         '
@@ -1872,9 +1869,6 @@ Partial Class Start
         Me.TabPage2.ResumeLayout(False)
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ContextMenuStrip1.ResumeLayout(False)
-        CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataTable1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataTable2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TableLayoutPanel2.ResumeLayout(False)
         Me.TableLayoutPanel2.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)
