@@ -424,7 +424,7 @@ Public Class Form2
                 ' The logo is loaded without an existence check, unlike the other images. The file
                 ' must be present in the application folder, otherwise Image.FromFile throws and
                 ' the page is not completed.
-                e.Graphics.DrawImage(Image.FromFile(Application.StartupPath & "\logo.png"), RectanglePage)
+                e.Graphics.DrawImage(Image.FromFile(Path.Combine(Application.StartupPath, "logo.png")), RectanglePage)
                 e.Graphics.DrawString(My.Resources.Resource.Advertising1, New Font("arial", 8, FontStyle.Italic), Brushes.Black, 50, 217)
                 e.Graphics.DrawString(My.Resources.Resource.Advertising2, New Font("arial", 8, FontStyle.Italic), Brushes.Black, 50, 220)
 

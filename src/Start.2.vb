@@ -2,7 +2,7 @@ Partial Public Class Start
     Inherits System.Windows.Forms.Form
 
     Public fichier As MaStructure
-    Private Sub PrivateImport3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrivateImport3ToolStripMenuItem.Click
+    Private Sub PrivateImport3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrivateImport3ToolStripMenuItem.Click, PrivateImport1ToolStripMenuItem.Click, PrivateImport2ToolStripMenuItem.Click
         Dim appExcel As New Microsoft.Office.Interop.Excel.Application
 
         ' Runs only while the status label shows text; otherwise nothing is imported.
