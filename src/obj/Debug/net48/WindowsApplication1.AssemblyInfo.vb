@@ -18,7 +18,7 @@ Imports System.Reflection
  Assembly: System.Reflection.AssemblyDescriptionAttribute("Enregistre les tests d'étanchéité à l'air et à l'eau des réseaux d'assainissement"& _ 
     ", et en imprime le rapport."),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+441ade9b2c0bdcef184430879194b3185f37f6cc"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+f3f9205c87caf54724e569e6620ca5100f2e7231"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Tests d'étanchéité des réseaux d'assainissement"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("WindowsApplication1"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 
