@@ -29,7 +29,7 @@ Public Class Form5
     ''' <summary>True while AirTest's button 5 holds the purge open.</summary>
     Public PressF5 As Boolean
     Public thread2 As Thread
-    ''' <summary>Set when the main window closes: the solenoid thread then ends.</summary>
+    ''' <summary>Set when the main window is disposed, as the program closes: the solenoid thread then ends.</summary>
     Private Fin As Boolean
     ''' <summary>Start.SerialPort1, taken on the UI thread so the solenoid thread uses the same port.</summary>
     Private ReadOnly Port As IO.Ports.SerialPort
@@ -55,7 +55,7 @@ Public Class Form5
         Label37.Text = iniHard.Etalonnage
         Label4.Text = "non connecté"
 
-        AddHandler Start.FormClosed, Sub() Fin = True
+        AddHandler Start.Disposed, Sub() Fin = True
         Port = Start.SerialPort1
         If iniHard.Port <> "" And Not Port.IsOpen Then
             Try

@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("Microsoft.Office.Interop.Excel"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+f3f9205c87caf54724e569e6620ca5100f2e7231"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+d9b09da1c93887cdd9eeea6f0e0c82933e016b1f"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Microsoft.Office.Interop.Excel"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("Microsoft.Office.Interop.Excel"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 

@@ -1,0 +1,15 @@
+#!/usr/bin/env bash
+# Builds and starts the program: on the desktop when DISPLAY is set, else in a virtual X display.
+# A CUPS PDF queue stands in for the printer that Mono's printing needs.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build src -c Release -v quiet -nologo
+(service cups start || cupsd) >/dev/null 2>&1 || true
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || lpadmin -p PDF -E -v cups-pdf:/ 2>/dev/null || true
+lpadmin -d PDF 2>/dev/null || true
+cd src/bin/Release/net48
+if [ -n "${DISPLAY:-}" ]; then
+  MONO_IOMAP=all exec mono WindowsApplication1.exe
+else
+  MONO_IOMAP=all exec xvfb-run -a -s "-screen 0 1366x850x24" mono WindowsApplication1.exe
+fi

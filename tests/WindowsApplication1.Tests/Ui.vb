@@ -1,0 +1,61 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs every test on one UI thread, since the program's forms are default instances of that
+''' thread, and starts each test from a new empty project.
+''' </summary>
+Public Module Ui
+    Private ReadOnly Pret As New ManualResetEvent(False)
+    Private Marshal As Control
+
+    Private Sub Demarrer()
+        Dim fil As New Thread(Sub()
+                                  Marshal = New Control()
+                                  Dim poignee As IntPtr = Marshal.Handle
+                                  Pret.Set()
+                                  Application.Run()
+                              End Sub)
+        fil.SetApartmentState(ApartmentState.STA)
+        fil.IsBackground = True
+        fil.Start()
+        Pret.WaitOne()
+    End Sub
+
+    Public Sub Run(ByVal action As Action)
+        SyncLock Pret
+            If Marshal Is Nothing Then Demarrer()
+        End SyncLock
+        Marshal.Invoke(action)
+    End Sub
+
+    Public ReadOnly Property Start As Start
+        Get
+            Return Global.WindowsApplication1.My.MyProject.Forms.Start
+        End Get
+    End Property
+
+    ''' <summary>A new empty project in a new file, as Nouveau makes it.</summary>
+    Public Function NouveauProjet() As String
+        Dim chemin As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
+        Start.NouveauProjet(chemin)
+        Return chemin
+    End Function
+
+    ''' <summary>Calls a private handler or routine of a form, as its control's event would.</summary>
+    Public Function Appeler(ByVal objet As Object, ByVal nom As String, ParamArray args() As Object) As Object
+        Dim methode As MethodInfo = objet.GetType().GetMethod(nom, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        If args.Length = 0 And methode.GetParameters().Length = 2 Then args = New Object() {Nothing, EventArgs.Empty}
+        Try
+            Return methode.Invoke(objet, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    Public Function NouveauTest(ByVal nom As String) As Start.MaStructureTest
+        Dim test As New Start.MaStructureTest With {.nom1 = nom, .typeelement = Global.WindowsApplication1.My.Resources.Resource.Canalization1, .protocole = Start.ComboBox12.Items(2), .pmax = 0.1, .pmin = 0.085, .tpscalcule = 180}
+        Return test
+    End Function
+End Module
