@@ -4,9 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src -c Release -v quiet -nologo
-(service cups start || cupsd) >/dev/null 2>&1 || true
-lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || lpadmin -p PDF -E -v cups-pdf:/ 2>/dev/null || true
-lpadmin -d PDF 2>/dev/null || true
+bash printer.sh
 cd src/bin/Release/net48
 if [ -n "${DISPLAY:-}" ]; then
   MONO_IOMAP=all exec mono WindowsApplication1.exe

@@ -18,7 +18,7 @@ Imports System.Reflection
  Assembly: System.Reflection.AssemblyDescriptionAttribute("Enregistre les tests d'étanchéité à l'air et à l'eau des réseaux d'assainissement"& _ 
     ", et en imprime le rapport."),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+d9b09da1c93887cdd9eeea6f0e0c82933e016b1f"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+0bef32b5695f60dfcded43d5f5d944b5c06c6c81"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Tests d'étanchéité des réseaux d'assainissement"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("WindowsApplication1"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0"),  _

@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("Microsoft.Office.Interop.Excel"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+d9b09da1c93887cdd9eeea6f0e0c82933e016b1f"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+0bef32b5695f60dfcded43d5f5d944b5c06c6c81"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("Microsoft.Office.Interop.Excel"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("Microsoft.Office.Interop.Excel"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 

@@ -1,0 +1,178 @@
+Imports System.IO
+Imports System.Drawing.Printing
+Imports System.Reflection
+Imports WindowsApplication1.Tests.Ui
+Imports Excel = Microsoft.Office.Interop.Excel
+Imports Res = WindowsApplication1.My.Resources.Resource
+
+Public Class EssaiTests
+
+    Private ReadOnly Property Formes As Global.WindowsApplication1.My.MyProject.MyForms
+        Get
+            Return Global.WindowsApplication1.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Function Dernier() As Start.MaStructureTest
+        Return Start.fichier.Mestest.Last()
+    End Function
+
+    <Fact>
+    Public Sub CreerAjouteUnTestAvecLesParametresDuProtocole()
+        Run(Sub()
+                NouveauProjet()
+                Start.TextBox16.Text = "Opérateur B"
+                Formes.Form4.ComboBox6.SelectedIndex = 2
+                Formes.Form4.ComboBox2.SelectedIndex = 1
+                Formes.Form4.Copierlesparam()
+                Assert.Equal(Start.ComboBox12.Items(2), Dernier().protocole)
+                Assert.Equal(Res.Manhole1, Dernier().typeelement)
+                Assert.Equal("Opérateur B", Dernier().Operateur)
+                Assert.Equal(0.1, Dernier().pmax)
+                Assert.Equal(0.085, Dernier().pmin)
+                Assert.True(Dernier().pstab > Dernier().pmax And Dernier().pstabmax > Dernier().pstab)
+                Assert.Equal(-1, Start.NumeroTestEnCours)
+                Formes.Form4.ComboBox6.SelectedIndex = 4
+                Formes.Form4.Copierlesparam()
+                Assert.True(Dernier().TestPnegative And Dernier().pmax < Dernier().pmin And Dernier().pmin < 0)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RelancerPreregleLeProtocoleEtLeType()
+        Run(Sub()
+                NouveauProjet()
+                Dim test = NouveauTest("R9")
+                test.protocole = Start.ComboBox12.Items(1)
+                test.typeelement = Res.Seal1
+                Start.fichier.Mestest.Add(test)
+                Start.RefreshTestList()
+                Appeler(Start, "RelancerLeTestToolStripMenuItem_Click")
+                Assert.Equal(1, Formes.Form4.ComboBox6.SelectedIndex)
+                Assert.Equal(Res.Seal1, Formes.Form4.ComboBox2.Text)
+                Assert.True(Formes.Form4.Visible)
+                Formes.Form4.Hide()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnTestLCMeneParLeCurseurVaJusquAuResultat()
+        Run(Sub()
+                NouveauProjet()
+                Formes.Form4.ComboBox6.SelectedIndex = 2
+                Formes.Form4.Copierlesparam()
+                Dernier().tpsstabcalcule = 2
+                Dernier().tpscalcule = 3
+                Dim air As AirTest = Formes.AirTest
+                air.PremierAffichage = True
+                Dim minuterie As New Timer With {.Interval = 100}
+                AddHandler minuterie.Tick, Sub()
+                                               If Dernier().resultat <> "" Then
+                                                   air.TrackBar1.Value = 0
+                                               ElseIf Dernier().tab_stabilisation.Count > Dernier().tpsstabcalcule Then
+                                                   air.TrackBar1.Value = 95
+                                               Else
+                                                   air.TrackBar1.Value = 115
+                                               End If
+                                           End Sub
+                minuterie.Start()
+                Appeler(air, "AirTest_Activated")
+                minuterie.Stop()
+                Formes.Form5.PauseThreadSolenoidManagement = True
+                Assert.Equal(Res.Result1, Dernier().resultat)
+                Assert.Equal(4, Dernier().tab_pression.Count)
+                Assert.Equal(3, Dernier().tpseffectif)
+                Assert.NotEmpty(Dernier().tab_pressurisation)
+                Assert.NotEmpty(Dernier().tab_depressurisation)
+                Assert.Equal(Format(Now, Formes.Form5.iniHard.FormatDate), Dernier().testdate)
+                Assert.Equal(Formes.Form5.Label8.Text, Dernier().appareil)
+                ' The solenoid thread ends when the main window is disposed, as when the program closes.
+                Start.Dispose()
+                Assert.True(Formes.Form5.thread2.Join(5000))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LExportEcritLesTestsDesLaLigne14DansLesUnitesDeLImport()
+        Run(Sub()
+                NouveauProjet()
+                For Each nom In {"E1", "E2", "E3"}
+                    Start.fichier.Mestest.Add(NouveauTest(nom))
+                Next
+                Start.fichier.Mestest(1).impregnation = True
+                Dim chemin As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xlsx")
+                Start.ExporterTests(chemin)
+                Dim appExcel As New Excel.Application
+                appExcel.Workbooks.Open(chemin)
+                Dim feuille As Excel.Worksheet = appExcel.ActiveWorkbook.ActiveSheet
+                Assert.Equal("E3", feuille.Cells(16, 14).Text)
+                Assert.Equal(100.0, CDbl(feuille.Cells(14, 8).Value))
+                Assert.Equal("avec", feuille.Cells(15, 19).Text)
+                Assert.Equal(Start.ComboBox12.Items(2), feuille.Cells(14, 7).Text)
+                Assert.Equal("", feuille.Cells(17, 14).Text)
+                appExcel.Quit()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LImportEauLitUnTestParLigneEtSauteColonneBVide()
+        Run(Sub()
+                Dim chemin As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xlsx")
+                Dim appExcel As New Excel.Application
+                appExcel.Workbooks.Add()
+                Dim feuille As Excel.Worksheet = appExcel.ActiveWorkbook.ActiveSheet
+                For Each ligne In {14, 15, 17}
+                    feuille.Cells(ligne, 2).Value = "15/12/2026"
+                    feuille.Cells(ligne, 14).Value = "C" & ligne
+                    feuille.Cells(ligne, 27).Value = 500
+                    feuille.Cells(ligne, 28).Value = 120
+                Next
+                feuille.Cells(16, 14).Value = "sans date"
+                appExcel.ActiveWorkbook.SaveAs(chemin)
+                appExcel.Quit()
+
+                NouveauProjet()
+                Start.ImporterFichierEau(chemin, 45, 13)
+                Assert.Equal({"C14", "C15", "C17"}, Start.fichier.Mestest.Select(Function(t) t.nom1).ToArray())
+                Assert.Equal(500, Dernier().volumecalcule)
+                Assert.Equal(Start.ComboBox12.Items(13), Dernier().protocole)
+                NouveauProjet()
+                Start.ImporterFichierEau(chemin, 2, 11)
+                Assert.Equal(2, Start.fichier.Mestest.Count)
+                Assert.Equal("120/500", Start.Label49.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeRapportCompteSesPagesEtImprimeLaPlageChoisie()
+        Run(Sub()
+                NouveauProjet()
+                For Each nom In {"P1", "P2", "P3"}
+                    Start.fichier.Mestest.Add(NouveauTest(nom))
+                    Start.fichier.Mestest.Last().resultat = Res.Result1
+                    Start.fichier.Mestest.Last().tab_pression.AddRange({100, 99, 98})
+                Next
+                Start.fichier.Mestest(2).resultat = Res.Result4
+                Formes.Form3.CheckBox7.Checked = True
+                Dim rapport As Form2 = Formes.Form2
+                For Each champ In {"currentpage", "currentpagerecap", "pageencours"}
+                    GetType(Form2).GetField(champ, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(rapport, 1)
+                Next
+                rapport.PrintDocument1.PrintController = New PreviewPrintController
+                rapport.PrintDocument1.Print()
+                Dim pages = CType(rapport.PrintDocument1.PrintController, PreviewPrintController).GetPreviewPageInfo()
+                Assert.Equal(5, pages.Length)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LaBoiteAProposMontreLesInformationsDuProgramme()
+        Run(Sub()
+                Dim apropos As AboutBox1 = Formes.AboutBox1
+                Appeler(apropos, "AboutBox1_Load")
+                Assert.Contains("étanchéité", apropos.LabelProductName.Text)
+                Assert.StartsWith("Version 1.0.0", apropos.LabelVersion.Text)
+                Assert.NotEqual("", apropos.TextBoxDescription.Text)
+            End Sub)
+    End Sub
+End Class
