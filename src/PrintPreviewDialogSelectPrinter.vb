@@ -20,7 +20,10 @@ Public Class PrintPreviewDialogSelectPrinter
         Using choix As New PrintDialog With {.Document = Document, .AllowSomePages = True, .UseEXDialog = True}
             Document.PrinterSettings.MinimumPage = 1
             Document.PrinterSettings.MaximumPage = 9999
-            If choix.ShowDialog(Me) = DialogResult.OK Then Document.Print()
+            If choix.ShowDialog(Me) <> DialogResult.OK Then Return
+            ' The preview left its own controller on the document: print through the printer's.
+            Document.PrintController = New StandardPrintController
+            Document.Print()
         End Using
     End Sub
 End Class
