@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Reflection
 Imports WindowsApplication1.Tests.Ui
@@ -173,6 +174,85 @@ Public Class EssaiTests
                 Assert.Contains("étanchéité", apropos.LabelProductName.Text)
                 Assert.StartsWith("Version 1.0.0", apropos.LabelVersion.Text)
                 Assert.NotEqual("", apropos.TextBoxDescription.Text)
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub UnExportReimporteParLImportPriveDonneLesMemesTests()
+        Run(Sub()
+                NouveauProjet()
+                For Each nom In {"X1", "X2", "X3"}
+                    Start.fichier.Mestest.Add(NouveauTest(nom))
+                    Start.fichier.Mestest.Last().testdate = "15/12/2026"
+                Next
+                Start.fichier.Mestest(1).impregnation = True
+                Start.fichier.Mestest(2).tab_stabilisation.AddRange({110, 111, 112})
+                Dim chemin As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xlsx")
+                Start.ExporterTests(chemin)
+                NouveauProjet()
+                Repondre("LRA", chemin)
+                Start.PrivateImport1ToolStripMenuItem.PerformClick()
+                Assert.Equal({"X1", "X2", "X3"}, Start.fichier.Mestest.Select(Function(t) t.nom1).ToArray())
+                Assert.Equal(0.1, Start.fichier.Mestest(0).pmax, 6)
+                Assert.Equal(0.085, Start.fichier.Mestest(0).pmin, 6)
+                Assert.True(Start.fichier.Mestest(1).impregnation)
+                Assert.Equal(Start.ComboBox12.Items(2), Start.fichier.Mestest(2).protocole)
+                Assert.Equal("X1", Start.TextBox11.Text)
+                Assert.Equal("15/12/2026", Start.fichier.Mestest(0).testdate)
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub LOptionCourbeLimiteeRamenePMaxLesMesuresAuDessus()
+        Run(Sub()
+                NouveauProjet()
+                Start.fichier.Mestest.Add(NouveauTest("G1"))
+                Dernier().tpscalcule = 2
+                ' 100.5 mBar lies above pmax (100): without the option it is drawn at y 22, with it on the pmax line at y 30.
+                Dernier().tab_pression.AddRange({100.5, 100.5, 100.5})
+                Dim courbe As Image = Nothing
+                Formes.Form3.CheckBox10.Checked = False
+                Start.DrawGraph(courbe, 1, 0)
+                Assert.Equal(Color.Green.ToArgb(), CType(courbe, Bitmap).GetPixel(300, 22).ToArgb())
+                Formes.Form3.CheckBox10.Checked = True
+                Start.DrawGraph(courbe, 1, 0)
+                Assert.NotEqual(Color.Green.ToArgb(), CType(courbe, Bitmap).GetPixel(300, 22).ToArgb())
+                Assert.Equal(Color.Green.ToArgb(), CType(courbe, Bitmap).GetPixel(300, 30).ToArgb())
+                Formes.Form3.CheckBox10.Checked = False
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LePlanEtLesSignaturesSeChoisissentEtSEffacent()
+        Run(Sub()
+                NouveauProjet()
+                Dim image As String = Path.Combine(Application.StartupPath, "logo.png")
+                Repondre(image)
+                Appeler(Start, "ButtonSelectMapFile_Click")
+                Assert.Equal(image, Start.Label65.Text)
+                Repondre(image)
+                Appeler(Start, "Button1_Click", Start.Button2, EventArgs.Empty)
+                Assert.Equal(image, Start.Label73.Text)
+                Assert.Equal("", Start.Label71.Text)
+                Appeler(Start, "EnregistrerToolStripMenuItem_Click")
+                Assert.Equal(image, Start.fichier.Monprojet.MapFileImagePath)
+                Assert.Equal(image, Start.fichier.Monprojet.signaturefile2)
+                Appeler(Start, "Button4_Click", Start.Button5, EventArgs.Empty)
+                Appeler(Start, "ButtonClearMapImageFilename_Click")
+                Assert.Equal("", Start.Label73.Text)
+                Assert.Equal("", Start.Label65.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeClientChoisiDansForm7RemplitLeProjet()
+        Run(Sub()
+                NouveauProjet()
+                Dim clients As Form7 = Formes.Form7
+                clients.DataGridView1.Rows.Add("Commune A", "1 rue Haute", "", "75001", "Paris")
+                clients.DataGridView1.CurrentCell = clients.DataGridView1.Rows(0).Cells(0)
+                Appeler(clients, "Button1_Click")
+                Assert.Equal("Commune A", Start.TextBox2.Text)
+                Assert.Equal("75001", Start.TextBox5.Text)
+                Assert.Equal("Paris", Start.TextBox6.Text)
             End Sub)
     End Sub
 End Class

@@ -59,3 +59,28 @@ Public Module Ui
         Return test
     End Function
 End Module
+
+Public Module Dialogues
+    ''' <summary>
+    ''' Answers the next modal dialogs in turn, as a user would: each answer is typed into the
+    ''' dialog's first text box and its accept button is pressed.
+    ''' </summary>
+    Public Sub Repondre(ParamArray reponses() As String)
+        Dim restantes As New Queue(Of String)(reponses)
+        Dim minuterie As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler minuterie.Tick, Sub()
+                                       For Each boite As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                           If restantes.Count = 0 Or Not boite.Modal Or Not boite.Visible Then Continue For
+                                           Dim saisie As Control = Controles(boite).FirstOrDefault(Function(c) (TypeOf c Is TextBox AndAlso Not CType(c, TextBox).ReadOnly) Or (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList))
+                                           saisie.Text = restantes.Dequeue()
+                                           boite.AcceptButton.PerformClick()
+                                       Next
+                                       If restantes.Count = 0 Then minuterie.Stop()
+                                   End Sub
+        minuterie.Start()
+    End Sub
+
+    Private Function Controles(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controles(c)))
+    End Function
+End Module
