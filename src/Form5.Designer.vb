@@ -31,6 +31,8 @@ Partial Class Form5
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
         '
@@ -86,6 +88,19 @@ Partial Class Form5
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(300, 20)
         '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(12, 115)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(150, 20)
+        Me.Label7.Text = "Vannes :"
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(170, 115)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(300, 20)
+        '
         'Timer1
         '
         Me.Timer1.Enabled = True
@@ -95,8 +110,8 @@ Partial Class Form5
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(484, 124)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.Label8, Me.Label2, Me.Label37, Me.Label3, Me.Label4, Me.Label5, Me.Label6})
+        Me.ClientSize = New System.Drawing.Size(484, 149)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label1, Me.Label8, Me.Label2, Me.Label37, Me.Label3, Me.Label4, Me.Label5, Me.Label6, Me.Label7, Me.Label9})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.Name = "Form5"
@@ -113,5 +128,7 @@ Partial Class Form5
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class

@@ -29,10 +29,14 @@ Public Class Form5
     ''' <summary>True while AirTest's button 5 holds the purge open.</summary>
     Public PressF5 As Boolean
     Public thread2 As Thread
+    ''' <summary>The last valve command sent, shown in the window.</summary>
+    Public DerniereCommande As String = ""
     ''' <summary>Set when the main window is disposed, as the program closes: the solenoid thread then ends.</summary>
     Private Fin As Boolean
     ''' <summary>Start.SerialPort1, taken on the UI thread so the solenoid thread uses the same port.</summary>
     Private ReadOnly Port As IO.Ports.SerialPort
+    ''' <summary>What the device sent after its last complete line.</summary>
+    Private Attente As String = ""
 
     Public Sub New()
         InitializeComponent()
@@ -62,7 +66,6 @@ Public Class Form5
                 Port.PortName = iniHard.Port
                 Port.NewLine = vbLf
                 Port.Open()
-                AddHandler Port.DataReceived, AddressOf Port_DataReceived
                 Label4.Text = iniHard.Port
             Catch ex As Exception
                 Label4.Text = iniHard.Port & " : " & ex.Message
@@ -71,24 +74,25 @@ Public Class Form5
     End Sub
 
     ''' <summary>
-    ''' Reads the lines the device sends; a line of four numbers updates can0 to can3.
+    ''' Adds what the device sent to the text pending; each complete line of four numbers updates
+    ''' can0 to can3. Timer1 polls the port, since Mono's SerialPort raises no DataReceived.
     ''' </summary>
-    Private Sub Port_DataReceived(sender As Object, e As IO.Ports.SerialDataReceivedEventArgs)
-        While Port.IsOpen AndAlso Port.BytesToRead > 0
-            Dim valeurs() As String = Port.ReadLine().Split(New Char() {";"c, " "c, ControlChars.Tab, ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
+    Private Sub Lire(ByVal texte As String)
+        Dim lignes() As String = (Attente & texte).Split(ControlChars.Lf)
+        Attente = lignes(lignes.Length - 1)
+        For Each ligne As String In lignes.Take(lignes.Length - 1)
+            Dim valeurs() As String = ligne.Split(New Char() {";"c, " "c, ControlChars.Tab, ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
             Dim lues(3) As Double
-            If valeurs.Length <> 4 Then Continue While
-            For i As Integer = 0 To 3
-                If Not Double.TryParse(valeurs(i), NumberStyles.Float, CultureInfo.InvariantCulture, lues(i)) Then Continue While
-            Next
+            If valeurs.Length <> 4 OrElse Not Enumerable.Range(0, 4).All(Function(i) Double.TryParse(valeurs(i), NumberStyles.Float, CultureInfo.InvariantCulture, lues(i))) Then Continue For
             can0 = lues(0)
             can1 = lues(1)
             can2 = lues(2)
             can3 = lues(3)
-        End While
+        Next
     End Sub
 
     Private Sub Envoyer(ByVal commande As String)
+        DerniereCommande = commande
         If Port.IsOpen Then Port.WriteLine(commande)
     End Sub
 
@@ -133,7 +137,9 @@ Public Class Form5
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        If Port.IsOpen AndAlso Port.BytesToRead > 0 Then Lire(Port.ReadExisting())
         Label6.Text = String.Format("{0:0.0} ; {1:0.0} ; {2:0.0} ; {3:0.0}", can0, can1, can2, can3)
+        Label9.Text = DerniereCommande
     End Sub
 
     Private Sub Form5_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
