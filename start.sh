@@ -9,5 +9,6 @@ cd src/bin/Release/net48
 if [ -n "${DISPLAY:-}" ]; then
   MONO_IOMAP=all exec mono WindowsApplication1.exe
 else
-  MONO_IOMAP=all exec xvfb-run -a -s "-screen 0 1366x850x24" mono WindowsApplication1.exe
+  # A window manager activates the windows: the test window starts its run when it is activated.
+  MONO_IOMAP=all exec xvfb-run -a -s "-screen 0 1366x850x24" sh -c 'openbox & exec mono WindowsApplication1.exe'
 fi
