@@ -163,6 +163,17 @@ Public Class EssaiTests
                 rapport.PrintDocument1.Print()
                 Dim pages = CType(rapport.PrintDocument1.PrintController, PreviewPrintController).GetPreviewPageInfo()
                 Assert.Equal(5, pages.Length)
+
+                ' With a plan, the annex is one more page; pages 2 to 3 give the results table and the first sheet.
+                Start.Label65.Text = Path.Combine(Application.StartupPath, "logo.png")
+                rapport.PrintDocument1.Print()
+                Assert.Equal(6, CType(rapport.PrintDocument1.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
+                rapport.PrintDocument1.PrinterSettings.PrintRange = PrintRange.SomePages
+                rapport.PrintDocument1.PrinterSettings.FromPage = 2
+                rapport.PrintDocument1.PrinterSettings.ToPage = 3
+                rapport.PrintDocument1.Print()
+                Assert.Equal(2, CType(rapport.PrintDocument1.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
+                Start.Label65.Text = ""
             End Sub)
     End Sub
 
