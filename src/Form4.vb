@@ -18,12 +18,12 @@ Public Class Form4
         {-0.1, -0.085, -0.11, -0.12, 300, 180, True, True, True},
         {1.0, 0.9, 1.1, 1.2, 300, 1800, True, False, False},
         {10.0, 9.5, 11.0, 12.0, 300, 1800, True, False, False},
-        {30.0, 29.0, 33.0, 36.0, 300, 1800, True, False, False},
+        {20.0, 19.0, 22.0, 24.0, 300, 1800, True, False, False},
         {0.3, 0.25, 0.33, 0.36, 300, 180, True, True, False},
         {0.5, 0.45, 0.55, 0.6, 300, 180, True, True, False},
         {-0.2, -0.185, -0.22, -0.24, 300, 180, True, True, True},
         {0.05, 0.05, 0.05, 0.05, 0, 1800, False, False, False},
-        {1.0, 0.9, 1.1, 1.2, 300, 180, True, True, False},
+        {0.4, 0.35, 0.44, 0.48, 300, 180, True, True, False},
         {0.05, 0.05, 0.05, 0.05, 0, 1800, False, False, False}}
 
     Public Sub New()

@@ -29,7 +29,7 @@ Partial Public Class Start
                         ' Each imported row is appended after the existing tests, and the fields
                         ' below always write to that last entry.
                         fichier.Mestest.Add(New MaStructureTest)
-                        fichier.Mestest.Item(fichier.Mestest.Count - 1).testdate = appFeuille.Cells(ch, 2).value
+                        fichier.Mestest.Item(fichier.Mestest.Count - 1).testdate = appFeuille.Cells(ch, 2).text
                         fichier.Mestest.Item(fichier.Mestest.Count - 1).testtime = appFeuille.Cells(ch, 3).text
                         fichier.Mestest.Item(fichier.Mestest.Count - 1).appareil = appFeuille.Cells(ch, 4).text
                         fichier.Mestest.Item(fichier.Mestest.Count - 1).etalonnage = appFeuille.Cells(ch, 5).text
@@ -48,9 +48,9 @@ Partial Public Class Start
                         If appFeuille.Cells(ch, 22).value <> 0 Then
                             Dim i As Integer
 
-                            ' The bounds are inclusive, so a count of 3 adds four zero entries; a
+                            ' The bounds are inclusive, so a count of 3 adds three zero entries; a
                             ' count of 0 adds none.
-                            For i = 0 To appFeuille.Cells(ch, 22).value
+                            For i = 1 To appFeuille.Cells(ch, 22).value
                                 fichier.Mestest.Item(fichier.Mestest.Count - 1).tab_stabilisation.Add(0)
                             Next
                         End If

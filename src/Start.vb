@@ -22,7 +22,13 @@ Partial Public Class Start
         ToolStripButton10.Enabled = True
         ToolStripButton11.Enabled = True
 
-        If fichier.Mestest.Count <= 0 Then Return
+        ' With no test to show, the test blocks are hidden, as they start (Start.resx).
+        If fichier.Mestest.Count <= 0 Then
+            GroupBox1.Hide()
+            GroupBox2.Hide()
+            TabControl2.Hide()
+            Return
+        End If
         ' Rows past the last entry of Mestest have no test behind them.
         If DataGridView1.CurrentCell.RowIndex > fichier.Mestest.Count - 1 Then Return
 
@@ -59,9 +65,9 @@ Partial Public Class Start
         ' filled, so the values written here come after anything it sets.
         ComboBox12_SelectedIndexChanged(sender, e)
 
-        ' Item 11 shows durations and volumes; every other protocol shows pressures. Pressures are
+        ' Items 11 and 13 show durations and volumes; every other protocol shows pressures. Pressures are
         ' multiplied by 1000 for display in mB, so pmax 0.1 shows "100.0".
-        If fichier.Mestest(DataGridView1.CurrentCell.RowIndex).protocole <> ComboBox12.Items(11).ToString And protocolesel = False Then
+        If fichier.Mestest(DataGridView1.CurrentCell.RowIndex).protocole <> ComboBox12.Items(11).ToString And fichier.Mestest(DataGridView1.CurrentCell.RowIndex).protocole <> ComboBox12.Items(13).ToString And protocolesel = False Then
             Label22.Text = Format(fichier.Mestest(DataGridView1.CurrentCell.RowIndex).pmax * 1000, "#0.0")
             If fichier.Mestest(DataGridView1.CurrentCell.RowIndex).TestPnegative = True Then
                 ' For a negative-pressure test the sign of pmax - pmin is reversed and the result
@@ -511,6 +517,7 @@ Partial Public Class Start
     ''' Saves the test being edited before the list is rebuilt.
     ''' </summary>
     Private Sub RafraichirToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RafraichirToolStripMenuItem.Click
+        If ToolStripStatusLabel1.Text = "" Then Return
 
         'deselect last test
         If NumeroTestEnCours <> -1 Then savetestencours()

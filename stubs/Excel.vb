@@ -1,6 +1,7 @@
 ' Stands in for Excel's COM interop (Microsoft.Office.Interop.Excel): there is no Excel here, so
 ' the workbooks are read and written as .xlsx files by ClosedXML. Only the members the program
 ' calls are here.
+Imports System.Globalization
 Imports ClosedXML.Excel
 
 Namespace Global.Microsoft.Office.Interop.Excel
@@ -13,12 +14,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Public Sub New()
             Workbooks = New Workbooks(Me)
         End Sub
-
-        Public ReadOnly Property ActiveSheet As Worksheet
-            Get
-                Return ActiveWorkbook.ActiveSheet
-            End Get
-        End Property
 
         Public Sub Quit()
             If ActiveWorkbook IsNot Nothing Then ActiveWorkbook.Close()
@@ -89,21 +84,45 @@ Namespace Global.Microsoft.Office.Interop.Excel
             cell = xlCell
         End Sub
 
-        ''' <summary>The cell as it is shown: empty text for an empty cell.</summary>
+        ''' <summary>
+        ''' The cell as it is shown: empty text for an empty cell, a date or time in its number format
+        ''' (ClosedXML gives their serial number); a built-in date format (id 14) is the system's short date.
+        ''' </summary>
         Public ReadOnly Property Text As String
             Get
-                Return cell.GetFormattedString()
+                If cell.DataType <> XLDataType.DateTime Then Return cell.GetFormattedString()
+                Dim format As String = cell.Style.NumberFormat.Format
+                If format = "" Then format = FormatsIntegres(cell.Style.NumberFormat.NumberFormatId)
+                Return New ExcelNumberFormat.NumberFormat(format).Format(cell.GetDateTime(), CultureInfo.CurrentCulture)
             End Get
         End Property
 
-        ''' <summary>Nothing for an empty cell, as Excel gives; a number, date, Boolean or text otherwise.</summary>
+        ''' <summary>Excel's built-in date and time formats, which a file names by their id alone.</summary>
+        Private Shared Function FormatsIntegres(ByVal id As Integer) As String
+            Select Case id
+                Case 15 : Return "d-mmm-yy"
+                Case 16 : Return "d-mmm"
+                Case 17 : Return "mmm-yy"
+                Case 18 : Return "h:mm AM/PM"
+                Case 19 : Return "h:mm:ss AM/PM"
+                Case 20 : Return "h:mm"
+                Case 21 : Return "h:mm:ss"
+                Case 22 : Return CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern & " h:mm"
+                Case Else : Return CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
+            End Select
+        End Function
+
+        ''' <summary>
+        ''' Nothing for an empty cell, as Excel gives; a number, date, Boolean or text otherwise. Text is
+        ''' written as text, even when it reads as a date or a number.
+        ''' </summary>
         Public Property Value As Object
             Get
                 If cell.IsEmpty() Then Return Nothing
                 Return cell.Value
             End Get
             Set(ByVal v As Object)
-                cell.Value = v
+                cell.SetValue(v)
             End Set
         End Property
     End Class

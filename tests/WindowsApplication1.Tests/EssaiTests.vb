@@ -137,10 +137,10 @@ Public Class EssaiTests
                 Assert.Equal({"C14", "C15", "C17"}, Start.fichier.Mestest.Select(Function(t) t.nom1).ToArray())
                 Assert.Equal(500, Dernier().volumecalcule)
                 Assert.Equal(Start.ComboBox12.Items(13), Dernier().protocole)
+                Assert.Equal("120/500", Start.Label49.Text)
                 NouveauProjet()
                 Start.ImporterFichierEau(chemin, 2, 11)
                 Assert.Equal(2, Start.fichier.Mestest.Count)
-                Assert.Equal("120/500", Start.Label49.Text)
             End Sub)
     End Sub
 
@@ -183,6 +183,7 @@ Public Class EssaiTests
                 Dim apropos As AboutBox1 = Formes.AboutBox1
                 Appeler(apropos, "AboutBox1_Load")
                 Assert.Contains("étanchéité", apropos.LabelProductName.Text)
+                Assert.Equal("À propos de " & apropos.LabelProductName.Text, apropos.Text)
                 Assert.StartsWith("Version 1.0.0", apropos.LabelVersion.Text)
                 Assert.NotEqual("", apropos.TextBoxDescription.Text)
             End Sub)
@@ -193,8 +194,10 @@ Public Class EssaiTests
                 NouveauProjet()
                 For Each nom In {"X1", "X2", "X3"}
                     Start.fichier.Mestest.Add(NouveauTest(nom))
-                    Start.fichier.Mestest.Last().testdate = "15/12/2026"
+                    Start.fichier.Mestest.Last().testdate = "25/03/2026"
+                    Start.fichier.Mestest.Last().testtime = "09:15:00"
                 Next
+                Start.fichier.Mestest(0).testdate = "12/03/2026"
                 Start.fichier.Mestest(1).impregnation = True
                 Start.fichier.Mestest(2).tab_stabilisation.AddRange({110, 111, 112})
                 Dim chemin As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xlsx")
@@ -208,7 +211,9 @@ Public Class EssaiTests
                 Assert.True(Start.fichier.Mestest(1).impregnation)
                 Assert.Equal(Start.ComboBox12.Items(2), Start.fichier.Mestest(2).protocole)
                 Assert.Equal("X1", Start.TextBox11.Text)
-                Assert.Equal("15/12/2026", Start.fichier.Mestest(0).testdate)
+                Assert.Equal({"12/03/2026", "25/03/2026"}, Start.fichier.Mestest.Take(2).Select(Function(t) t.testdate).ToArray())
+                Assert.Equal("09:15:00", Start.fichier.Mestest(0).testtime)
+                Assert.Equal(3, Start.fichier.Mestest(2).tab_stabilisation.Count)
             End Sub)
     End Sub
     <Fact>

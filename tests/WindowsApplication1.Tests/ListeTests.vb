@@ -33,6 +33,16 @@ Public Class ListeTests
     End Sub
 
     <Fact>
+    Public Sub RafraichirSansProjetOuvertNeFaitRien()
+        Run(Sub()
+                Using fenetre As New Start
+                    Appeler(fenetre, "RafraichirToolStripMenuItem_Click")
+                    Assert.Equal(0, fenetre.DataTable1.Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SupprimerRetireLeTestEtAfficheLeSuivant()
         Run(Sub()
                 TroisTests(1)

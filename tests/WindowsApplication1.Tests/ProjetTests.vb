@@ -96,6 +96,40 @@ Public Class ProjetTests
     End Sub
 
     <Fact>
+    Public Sub LImpregnationDUnTestQuiNEstPasEnBetonNEstPasEcriteDepuisLaBoiteCachee()
+        Run(Sub()
+                NouveauProjet()
+                Start.fichier.Mestest.Add(NouveauTest("B1"))
+                Start.fichier.Mestest(0).materiau = Start.ComboBox2.Items(0)
+                Start.fichier.Mestest(0).impregnation = True
+                Start.fichier.Mestest.Add(NouveauTest("P1"))
+                Start.fichier.Mestest(1).materiau = "PVC"
+                Start.RefreshTestList()
+                Start.DataGridView1_CellClick(Nothing, Nothing)
+                Start.DataGridView1.CurrentCell = Start.DataGridView1.Rows(1).Cells(0)
+                Start.DataGridView1_CellClick(Nothing, Nothing)
+                Start.savetestencours()
+                Assert.True(Start.fichier.Mestest(0).impregnation)
+                Assert.False(Start.fichier.Mestest(1).impregnation)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnProjetSansTestNeMontrePasLesBlocsDuTest()
+        Run(Sub()
+                Start.Show()
+                NouveauProjet()
+                Start.fichier.Mestest.Add(NouveauTest("R1"))
+                Start.RefreshTestList()
+                Start.DataGridView1_CellClick(Nothing, Nothing)
+                Assert.True(Start.GroupBox1.Visible And Start.GroupBox2.Visible And Start.TabControl2.Visible)
+                Start.SupprimerTest(0)
+                Assert.False(Start.GroupBox1.Visible Or Start.GroupBox2.Visible Or Start.TabControl2.Visible)
+                Start.Hide()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LeProtocoleVolumeMasqueLesPressions()
         Run(Sub()
                 Start.ComboBox12.SelectedIndex = 11
@@ -103,6 +137,8 @@ Public Class ProjetTests
                 Assert.StartsWith("Volume", Start.Label50.Text)
                 Start.ComboBox12.SelectedIndex = 2
                 Assert.DoesNotContain("Volume", Start.Label50.Text)
+                Start.ComboBox12.SelectedIndex = 13
+                Assert.StartsWith("Volume", Start.Label50.Text)
             End Sub)
     End Sub
 End Class
