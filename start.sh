@@ -5,6 +5,8 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src -c Release -v quiet -nologo
 bash printer.sh
+# Mono's file dialogs start in the home folder's Desktop and refuse every typed path without it.
+mkdir -p "$HOME/Desktop"
 cd src/bin/Release/net48
 if [ -n "${DISPLAY:-}" ]; then
   MONO_IOMAP=all exec mono WindowsApplication1.exe
