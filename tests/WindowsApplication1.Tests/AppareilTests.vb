@@ -3,12 +3,6 @@ Imports Res = WindowsApplication1.My.Resources.Resource
 
 Public Class AppareilTests
 
-    Private ReadOnly Property Formes As Global.WindowsApplication1.My.MyProject.MyForms
-        Get
-            Return Global.WindowsApplication1.My.MyProject.Forms
-        End Get
-    End Property
-
     <Fact>
     Public Sub LaBandeDeStabilisationRemplitTientOuPurge()
         Run(Sub()

@@ -8,12 +8,6 @@ Imports Res = WindowsApplication1.My.Resources.Resource
 
 Public Class EssaiTests
 
-    Private ReadOnly Property Formes As Global.WindowsApplication1.My.MyProject.MyForms
-        Get
-            Return Global.WindowsApplication1.My.MyProject.Forms
-        End Get
-    End Property
-
     Private Function Dernier() As Start.MaStructureTest
         Return Start.fichier.Mestest.Last()
     End Function

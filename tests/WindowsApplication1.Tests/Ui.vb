@@ -30,9 +30,16 @@ Public Module Ui
         Marshal.Invoke(action)
     End Sub
 
+    ''' <summary>The program's default form instances.</summary>
+    Friend ReadOnly Property Formes As Global.WindowsApplication1.My.MyProject.MyForms
+        Get
+            Return Global.WindowsApplication1.My.MyProject.Forms
+        End Get
+    End Property
+
     Public ReadOnly Property Start As Start
         Get
-            Return Global.WindowsApplication1.My.MyProject.Forms.Start
+            Return Formes.Start
         End Get
     End Property
 
