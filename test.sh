@@ -4,6 +4,8 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/WindowsApplication1.Tests -c Release -v quiet -nologo
 bash printer.sh
+# Mono's file dialogs start in the home folder's Desktop and refuse every typed path without it.
+mkdir -p "$HOME/Desktop"
 # The runner sits beside the tests, so that the program's files (logo.png, hard.ini) are beside
 # the running executable, as they are beside the program.
 out=tests/WindowsApplication1.Tests/bin/Release/net48
