@@ -139,7 +139,7 @@ Public Class AirTest
                 Else
                     If ValeurCapteur / 1000 >= Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).pmax Then
                         Form5.ElectrovanneStop()
-                        ms_to_wait = 500 'on laisse 1/2 seconde à la soupape pour se fermer complètement
+                        ms_to_wait = 1000 'une mesure par seconde, ce qui laisse aussi à la soupape le temps de se fermer complètement
                         Etape = 4
                         Toggle = 0
                     Else
@@ -224,8 +224,7 @@ Public Class AirTest
                     Label6.Text = Format(Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).tpscalcule, "#0") + "/" + Format(Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).tpscalcule, "#0") + "s"
                 End If
 
-                ' Recording stores one sample per pass: 1 s after step 3 or ToolStripButton2, and
-                ' 500 ms when reached straight from step 1. It keeps tpscalcule + 1 samples
+                ' Recording stores one sample per pass, every second. It keeps tpscalcule + 1 samples
                 ' including the start one, so 180 gives 181. It fails early as soon as pressure
                 ' falls to pmin or below.
                 If Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).tab_pression.Count < Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).tpscalcule + 1 Then

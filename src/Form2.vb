@@ -97,6 +97,8 @@ Public Class Form2
                     ' index is 0-based. With interm 3, FromPage 6 gives index 6-1-3-1 = 1, which
                     ' is the second test.
                     currentpagetest = PrintDocument1.PrinterSettings.FromPage - 1 - interm - 1
+                    ' The page after the last sheet is the annex.
+                    If currentpagetest = Start.fichier.Mestest.Count And presentannexe Then currentpage = 4
                 End If
 
             End If
@@ -424,7 +426,9 @@ Public Class Form2
                 ' The logo is loaded without an existence check, unlike the other images. The file
                 ' must be present in the application folder, otherwise Image.FromFile throws and
                 ' the page is not completed.
-                e.Graphics.DrawImage(Image.FromFile(Path.Combine(Application.StartupPath, "logo.png")), RectanglePage)
+                Using logo As Image = Image.FromFile(Path.Combine(Application.StartupPath, "logo.png"))
+                    e.Graphics.DrawImage(logo, RectanglePage)
+                End Using
                 e.Graphics.DrawString(My.Resources.Resource.Advertising1, New Font("arial", 8, FontStyle.Italic), Brushes.Black, 50, 217)
                 e.Graphics.DrawString(My.Resources.Resource.Advertising2, New Font("arial", 8, FontStyle.Italic), Brushes.Black, 50, 220)
 
@@ -436,7 +440,9 @@ Public Class Form2
                     RectanglePage = New Rectangle(10, 228, 61, 36)
                     e.Graphics.DrawRectangle(Mypen, RectanglePage)
                     If File.Exists(Start.fichier.Monprojet.signaturefile1) Then
-                        e.Graphics.DrawImage(Image.FromFile(Start.fichier.Monprojet.signaturefile1), RectanglePage)
+                        Using signature As Image = Image.FromFile(Start.fichier.Monprojet.signaturefile1)
+                            e.Graphics.DrawImage(signature, RectanglePage)
+                        End Using
                     End If
                     e.Graphics.DrawString(My.Resources.Resource.Signature1, New Font("arial", 9, FontStyle.Regular), Brushes.Black, 12, 230)
                     e.Graphics.DrawString(Start.fichier.Monprojet.signature1, New Font("arial", 9, FontStyle.Regular), Brushes.Black, 12, 233)
@@ -446,7 +452,9 @@ Public Class Form2
                     RectanglePage = New Rectangle(74, 228, 62, 36)
                     e.Graphics.DrawRectangle(Mypen, RectanglePage)
                     If File.Exists(Start.fichier.Monprojet.signaturefile2) Then
-                        e.Graphics.DrawImage(Image.FromFile(Start.fichier.Monprojet.signaturefile2), RectanglePage)
+                        Using signature As Image = Image.FromFile(Start.fichier.Monprojet.signaturefile2)
+                            e.Graphics.DrawImage(signature, RectanglePage)
+                        End Using
                     End If
                     e.Graphics.DrawString(My.Resources.Resource.Signature2, New Font("arial", 9, FontStyle.Regular), Brushes.Black, 77, 230)
                     e.Graphics.DrawString(Start.fichier.Monprojet.signature2, New Font("arial", 9, FontStyle.Regular), Brushes.Black, 77, 233)
@@ -456,7 +464,9 @@ Public Class Form2
                     RectanglePage = New Rectangle(139, 228, 61, 36)
                     e.Graphics.DrawRectangle(Mypen, RectanglePage)
                     If File.Exists(Start.fichier.Monprojet.signaturefile3) Then
-                        e.Graphics.DrawImage(Image.FromFile(Start.fichier.Monprojet.signaturefile3), RectanglePage)
+                        Using signature As Image = Image.FromFile(Start.fichier.Monprojet.signaturefile3)
+                            e.Graphics.DrawImage(signature, RectanglePage)
+                        End Using
                     End If
                     e.Graphics.DrawString(My.Resources.Resource.Signature3, New Font("arial", 9, FontStyle.Regular), Brushes.Black, 141, 230)
                     e.Graphics.DrawString(Start.fichier.Monprojet.signature3, New Font("arial", 9, FontStyle.Regular), Brushes.Black, 141, 233)
@@ -466,6 +476,7 @@ Public Class Form2
 
                 ' Optional print date on the cover, taken from the Form3 option.
                 If Form3.CheckBox9.Checked Then
+                    RectanglePage = New Rectangle(10, 264, 61, 5)
                     e.Graphics.DrawRectangle(Mypen, RectanglePage)
                     e.Graphics.DrawString(My.Resources.Resource.DatePrint & Now.Date, New Font("arial", 9, FontStyle.Regular), Brushes.Black, 12, 265)
                 End If
@@ -493,8 +504,8 @@ Public Class Form2
                 Else
                     e.HasMorePages = True
                 End If
-                ' Advances to the results table. This runs after the range check on every path.
-                currentpage = currentpage + 1
+                ' Advances to the results table, unless the range ended here and reset the counters.
+                If e.HasMorePages Then currentpage = currentpage + 1
 
 
             ' Results table. The body is drawn only while currentpagerecap is within the interm
@@ -1036,7 +1047,9 @@ Public Class Form2
                     ' The annex image is stretched over the page from y 7 to 267. No logo is drawn
                     ' on this page.
                     RectanglePage = New Rectangle(10, 7, 190, 260)
-                    e.Graphics.DrawImage(Image.FromFile(Start.Label65.Text), RectanglePage)
+                    Using annexe As Image = Image.FromFile(Start.Label65.Text)
+                        e.Graphics.DrawImage(annexe, RectanglePage)
+                    End Using
                 End If
 
                 'imprime le numero de page
@@ -1062,14 +1075,18 @@ Public Class Form2
         If Form3.CheckBox4.Checked Then
             If File.Exists(Form3.Label1.Text) Then
                 Rec = New Rectangle(10, 7, 60, 30)
-                e.Graphics.DrawImage(Image.FromFile(Form3.Label1.Text), Rec)
+                Using logo As Image = Image.FromFile(Form3.Label1.Text)
+                    e.Graphics.DrawImage(logo, Rec)
+                End Using
             End If
 
         End If
         If Form3.CheckBox5.Checked Then
             If File.Exists(Form3.Label2.Text) Then
                 Rec = New Rectangle(140, 7, 60, 30)
-                e.Graphics.DrawImage(Image.FromFile(Form3.Label2.Text), Rec)
+                Using logo As Image = Image.FromFile(Form3.Label2.Text)
+                    e.Graphics.DrawImage(logo, Rec)
+                End Using
             End If
         End If
     End Sub

@@ -1,11 +1,12 @@
 Public Class Form7
     Private Sub SaveGridData(ByRef ThisGrid As DataGridView, ByVal Filename As String)
         ' Copies cells tab-separated, one line per row, which is the format LoadGridData splits
-        ' back; a tab or line break typed into a cell would shift columns on reload.
+        ' back; a tab or line break typed into a cell would shift columns on reload. With no cell
+        ' to select there is no content, and the file is written empty.
         ThisGrid.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         ThisGrid.SelectAll()
         IO.File.WriteAllText(Filename,
-        ThisGrid.GetClipboardContent().GetText().TrimEnd())
+        ThisGrid.GetClipboardContent()?.GetText().TrimEnd())
         ThisGrid.ClearSelection()
     End Sub
 

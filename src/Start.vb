@@ -229,7 +229,7 @@ Partial Public Class Start
 
         'Display the graph
 
-        If fichier.Mestest(DataGridView1.CurrentCell.RowIndex).tab_pression.Count > 0 And fichier.Mestest(DataGridView1.CurrentCell.RowIndex).protocole <> ComboBox12.Items(11).ToString Then
+        If fichier.Mestest(DataGridView1.CurrentCell.RowIndex).tab_pression.Count > 0 And fichier.Mestest(DataGridView1.CurrentCell.RowIndex).protocole <> ComboBox12.Items(11).ToString And protocolesel = False Then
             If fichier.Mestest(DataGridView1.CurrentCell.RowIndex).TestPnegative Then
                 ' PictureBox2.Image is passed ByRef, so VB writes the new bitmap back to the
                 ' property when the call returns.
@@ -243,6 +243,8 @@ Partial Public Class Start
             ' A blank 600x300 image replaces the previous test's graph.
             Dim bmp As New Bitmap(600, 300)
             Dim g As Graphics = Graphics.FromImage(bmp)
+            g.Dispose()
+            If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
             PictureBox2.Image = bmp
         End If
 
@@ -384,8 +386,8 @@ Partial Public Class Start
         ' DrawLines needs at least two points.
         If T.Count > 1 Then
             g.DrawLines(SolidPen, T.ToArray)
-            g.Dispose()
         End If
+        g.Dispose()
         ' Assigned even when nothing was plotted, so an image with only the axes replaces the old
         ' one.
         destination = bmp

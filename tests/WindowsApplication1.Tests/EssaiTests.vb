@@ -53,34 +53,43 @@ Public Class EssaiTests
     <Fact>
     Public Sub UnTestLCMeneParLeCurseurVaJusquAuResultat()
         Run(Sub()
-                NouveauProjet()
-                Formes.Form4.ComboBox6.SelectedIndex = 2
-                Formes.Form4.Copierlesparam()
-                Dernier().tpsstabcalcule = 2
-                Dernier().tpscalcule = 3
-                Dim air As AirTest = Formes.AirTest
-                air.PremierAffichage = True
-                Dim minuterie As New Timer With {.Interval = 100}
-                AddHandler minuterie.Tick, Sub()
-                                               If Dernier().resultat <> "" Then
-                                                   air.TrackBar1.Value = 0
-                                               ElseIf Dernier().tab_stabilisation.Count > Dernier().tpsstabcalcule Then
-                                                   air.TrackBar1.Value = 95
-                                               Else
-                                                   air.TrackBar1.Value = 115
-                                               End If
-                                           End Sub
-                minuterie.Start()
-                Appeler(air, "AirTest_Activated")
-                minuterie.Stop()
-                Formes.Form5.PauseThreadSolenoidManagement = True
-                Assert.Equal(Res.Result1, Dernier().resultat)
-                Assert.Equal(4, Dernier().tab_pression.Count)
-                Assert.Equal(3, Dernier().tpseffectif)
-                Assert.NotEmpty(Dernier().tab_pressurisation)
-                Assert.NotEmpty(Dernier().tab_depressurisation)
-                Assert.Equal(Format(Now, Formes.Form5.iniHard.FormatDate), Dernier().testdate)
-                Assert.Equal(Formes.Form5.Label8.Text, Dernier().appareil)
+                ' With stabilisation, then without: either way recording keeps one sample a second.
+                For Each stabilisation In {True, False}
+                    NouveauProjet()
+                    Formes.Form4.ComboBox6.SelectedIndex = 2
+                    Formes.Form4.Copierlesparam()
+                    Dernier().avecstabilisation = stabilisation
+                    Dernier().tpsstabcalcule = 2
+                    Dernier().tpscalcule = 3
+                    Dim air As AirTest = Formes.AirTest
+                    air.PremierAffichage = True
+                    Dim premiere As Integer = 0, resultat As Integer = 0
+                    Dim minuterie As New Timer With {.Interval = 100}
+                    AddHandler minuterie.Tick, Sub()
+                                                   If Dernier().tab_pression.Count > 0 And premiere = 0 Then premiere = Environment.TickCount
+                                                   If Dernier().resultat <> "" Then
+                                                       If resultat = 0 Then resultat = Environment.TickCount
+                                                       air.TrackBar1.Value = 0
+                                                   ElseIf Dernier().tab_stabilisation.Count > Dernier().tpsstabcalcule Then
+                                                       air.TrackBar1.Value = 95
+                                                   Else
+                                                       air.TrackBar1.Value = 115
+                                                   End If
+                                               End Sub
+                    minuterie.Start()
+                    Appeler(air, "AirTest_Activated")
+                    minuterie.Stop()
+                    Formes.Form5.PauseThreadSolenoidManagement = True
+                    Assert.Equal(Res.Result1, Dernier().resultat)
+                    Assert.Equal(4, Dernier().tab_pression.Count)
+                    Assert.Equal(3, Dernier().tpseffectif)
+                    Assert.NotEmpty(Dernier().tab_pressurisation)
+                    Assert.NotEmpty(Dernier().tab_depressurisation)
+                    Assert.Equal(Format(Now, Formes.Form5.iniHard.FormatDate), Dernier().testdate)
+                    Assert.Equal(Formes.Form5.Label8.Text, Dernier().appareil)
+                    ' Four samples a second apart, and the result one pass after the last.
+                    Assert.InRange(resultat - premiere, 3500, 5000)
+                Next
                 ' The solenoid thread ends when the main window is disposed, as when the program closes.
                 Start.Dispose()
                 Assert.True(Formes.Form5.thread2.Join(5000))
@@ -167,6 +176,17 @@ Public Class EssaiTests
                 rapport.PrintDocument1.PrinterSettings.ToPage = 3
                 rapport.PrintDocument1.Print()
                 Assert.Equal(2, CType(rapport.PrintDocument1.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
+                ' A range on the annex alone, then one on the cover alone: each prints its page, and the next print is whole.
+                For Each page In {6, 1}
+                    rapport.PrintDocument1.PrinterSettings.PrintRange = PrintRange.SomePages
+                    rapport.PrintDocument1.PrinterSettings.FromPage = page
+                    rapport.PrintDocument1.PrinterSettings.ToPage = page
+                    rapport.PrintDocument1.Print()
+                    Assert.Single(CType(rapport.PrintDocument1.PrintController, PreviewPrintController).GetPreviewPageInfo())
+                    rapport.PrintDocument1.PrinterSettings.PrintRange = PrintRange.AllPages
+                    rapport.PrintDocument1.Print()
+                    Assert.Equal(6, CType(rapport.PrintDocument1.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
+                Next
                 Start.Label65.Text = ""
             End Sub)
     End Sub
