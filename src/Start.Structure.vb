@@ -208,7 +208,8 @@ Partial Public Class Start
         Public tabElementRegard As New List(Of MaStructureElementRegard)
         ''' <summary>
         ''' The five tab_ series are saved and loaded through the tab_…Xml string properties of
-        ''' Start.4.vb. They start as empty lists, so a new or loaded test never holds Nothing.
+        ''' Start.StructureXml.vb. They start as empty lists, so a new or loaded test never holds
+        ''' Nothing.
         ''' </summary>
         <XmlIgnore> Public tab_pressurisation As New List(Of Double)
         <XmlIgnore> Public tab_stabilisation As New List(Of Double)
