@@ -1,5 +1,3 @@
-Imports System.IO.Ports
-Imports excel=Microsoft.Office.Interop.Excel
 ''' <summary>
 ''' Test sequence driven by Etape: -1 setup, 1 pressurise, 2 stabilise, 3 descend to test pressure,
 ''' 4 record, 5 depressurise, -2 finished. Every step works on the last entry of

@@ -1,15 +1,4 @@
-Imports Microsoft.Office.Interop
 Imports System.Globalization
-Imports System.Math
-Imports WindowsApplication1.structure_donneesFORM1
-Imports WindowsApplication1.TypeRegardSimple
-Imports WindowsApplication1.Start
-Imports System.Drawing.Printing
-Imports System.Windows.Forms
-Imports WindowsApplication1.ConduiteBranchee
-Imports WindowsApplication1.ConduiteFondu
-Imports WindowsApplication1.DessinPlan2
-Imports WindowsApplication1.DessinVolontairePlanB
 
 Partial Public Class Start
     Inherits System.Windows.Forms.Form
