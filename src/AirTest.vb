@@ -4,7 +4,7 @@
 ''' Start.fichier.Mestest, so that list must not be empty.
 ''' </summary>
 Public Class AirTest
-    Private Etape As Integer, cpt5 As Integer, ms_to_wait As Double, ms_to_wait_save As Double, Toggle As Boolean, firstdraw As Boolean, positionDraw As Integer, IsPositive As Boolean, ValeurCapteur As Double
+    Private Etape As Integer, cpt5 As Integer, ms_to_wait As Double, Toggle As Boolean, ValeurCapteur As Double
     ''' <summary>
     ''' Must be set True before the form is activated. The setup and loop run once per True value.
     ''' </summary>
@@ -14,8 +14,6 @@ Public Class AirTest
         If PremierAffichage Then
             PremierAffichage = False
             Etape = -1
-            firstdraw = True
-            IsPositive = True
             ' Paused so this form drives the valves directly during pressurisation and
             ' stabilisation.
             Form5.PauseThreadSolenoidManagement = True
@@ -129,7 +127,7 @@ Public Class AirTest
                         ms_to_wait = 500 'on laisse 1/2 seconde à la soupape pour se fermer complètement
                         Etape = 2
                         ' False means the first stabilisation pass stores a sample.
-                        Toggle = 0
+                        Toggle = False
                     Else
                         Form5.ElectrovanneAirEau()
                         Etape = 1
@@ -139,7 +137,7 @@ Public Class AirTest
                         Form5.ElectrovanneStop()
                         ms_to_wait = 1000 'une mesure par seconde, ce qui laisse aussi à la soupape le temps de se fermer complètement
                         Etape = 4
-                        Toggle = 0
+                        Toggle = False
                     Else
                         Form5.ElectrovanneAirEau()
                         Etape = 1
@@ -229,8 +227,6 @@ Public Class AirTest
                     Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).tab_pression.Add(ValeurCapteur)
                     If ValeurCapteur / 1000 <= Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).pmin Then
                         Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).resultat = My.Resources.Resource.Result4
-                        firstdraw = True
-                        positionDraw = 0
                         Start.DrawGraph(PictureBox2.Image, 1, Start.fichier.Mestest.Count - 1)
                         Etape = 5
                         ms_to_wait = 200
@@ -238,8 +234,6 @@ Public Class AirTest
                     End If
                 Else
                     Start.fichier.Mestest.item(Start.fichier.Mestest.Count - 1).resultat = My.Resources.Resource.Result1
-                    firstdraw = True
-                    positionDraw = 0
                     Start.DrawGraph(PictureBox2.Image, 1, Start.fichier.Mestest.Count - 1)
                     Etape = 5
                     ms_to_wait = 200
