@@ -32,7 +32,6 @@ Public Class Form2
     ''' 0-based index into Start.fichier.Mestest of the test whose detail sheet comes next.
     ''' </summary>
     Private currentpagetest As Integer
-    Private zoompreview As Double
 
     'Creation du document 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
@@ -679,7 +678,7 @@ Public Class Form2
                 End If
 
                 ' page avec les details des tests
-            Case Is = 3
+            Case 3
                 'Page de resultat
                 pageencours = 1 + interm + currentpagetest + 1
                 ' Guards against an index past the end, which can come from a FromPage beyond the
@@ -774,9 +773,9 @@ Public Class Form2
                     If Start.fichier.Mestest(currentpagetest).materiau = My.Resources.Resource.Concrete1 Or Start.fichier.Mestest(currentpagetest).materiau = My.Resources.Resource.ReinforcedConcrete1 Then
                         e.Graphics.DrawString(Start.Label30.Text & " :", New Font("arial", 9, FontStyle.Bold), Brushes.Black, 15, 122)
                         If Start.fichier.Mestest(currentpagetest).impregnation Then
-                            e.Graphics.DrawString(CStr(Start.ComboBox3.Items(1)), New Font("arial", 9, FontStyle.Regular), Brushes.Black, 60, 122)
+                            e.Graphics.DrawString(Start.ComboBox3.Items(1), New Font("arial", 9, FontStyle.Regular), Brushes.Black, 60, 122)
                         Else
-                            e.Graphics.DrawString(CStr(Start.ComboBox3.Items(0)), New Font("arial", 9, FontStyle.Regular), Brushes.Black, 60, 122)
+                            e.Graphics.DrawString(Start.ComboBox3.Items(0), New Font("arial", 9, FontStyle.Regular), Brushes.Black, 60, 122)
                         End If
                     End If
 
@@ -1041,7 +1040,7 @@ Public Class Form2
                 End If
 
 
-            Case Is = 4
+            Case 4
                 'Imprime l'annexe
                 If File.Exists(Start.Label65.Text) Then
                     ' The annex image is stretched over the page from y 7 to 267. No logo is drawn
@@ -1136,12 +1135,12 @@ Public Class Form2
 
         ' The preview fills the primary screen. Rendering in it, and printing from it, runs the
         ' PrintPage sequence above.
-        Dim Form As New PrintPreviewDialogSelectPrinter With {
+        Dim apercu As New PrintPreviewDialogSelectPrinter With {
             .Document = PrintDocument1,
-            .Width = CInt(Screen.PrimaryScreen.Bounds.Width.ToString),
-            .Height = CInt(Screen.PrimaryScreen.Bounds.Height.ToString)
+            .Width = Screen.PrimaryScreen.Bounds.Width,
+            .Height = Screen.PrimaryScreen.Bounds.Height
         }
-        Form.ShowDialog()
+        apercu.ShowDialog()
         ' ShowDialog blocks until the preview is closed. This form has no other role, so it closes
         ' right after.
         Me.Close()
