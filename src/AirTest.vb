@@ -182,10 +182,10 @@ Public Class AirTest
                     ' when a test is restarted.
                     Form5.PauseThreadSolenoidManagement = False
                     'si le thread n'a pas déja été cree aupar avant... ce qui arrive si vous souhaitez recommencer un test
-                    If Form5.thread2 Is Nothing Then
-                        Form5.thread2 = New System.Threading.Thread(AddressOf Form5.SolenoidManagementThread)
-                        Form5.thread2.Start()
-                        Form5.thread2.Priority = System.Threading.ThreadPriority.Normal
+                    If Form5.ThreadSolenoidManagement Is Nothing Then
+                        Form5.ThreadSolenoidManagement = New System.Threading.Thread(AddressOf Form5.SolenoidManagementThread)
+                        Form5.ThreadSolenoidManagement.Start()
+                        Form5.ThreadSolenoidManagement.Priority = System.Threading.ThreadPriority.Normal
                     End If
                     Etape = 3
                 End If
@@ -302,10 +302,10 @@ Public Class AirTest
             Form5.ElectrovannePurgeStep(600, 200)
             Form5.PauseThreadSolenoidManagement = False
             'si le thread n'a pas déja été cree aupar avant... ce qui arrive si vous souhaitez recommencer un test
-            If Form5.thread2 Is Nothing Then
-                Form5.thread2 = New System.Threading.Thread(AddressOf Form5.SolenoidManagementThread)
-                Form5.thread2.Start()
-                Form5.thread2.Priority = System.Threading.ThreadPriority.Normal
+            If Form5.ThreadSolenoidManagement Is Nothing Then
+                Form5.ThreadSolenoidManagement = New System.Threading.Thread(AddressOf Form5.SolenoidManagementThread)
+                Form5.ThreadSolenoidManagement.Start()
+                Form5.ThreadSolenoidManagement.Priority = System.Threading.ThreadPriority.Normal
             End If
             Etape = 3
         ElseIf Etape = 3 Then

@@ -28,7 +28,7 @@ Public Class Form5
     Public MsWaitBetween As Integer = 500
     ''' <summary>True while AirTest's button 5 holds the purge open.</summary>
     Public PressF5 As Boolean
-    Public thread2 As Thread
+    Public ThreadSolenoidManagement As Thread
     ''' <summary>The last valve command sent, shown in the window.</summary>
     Public DerniereCommande As String = ""
     ''' <summary>Set when the main window is disposed, as the program closes: the solenoid thread then ends.</summary>

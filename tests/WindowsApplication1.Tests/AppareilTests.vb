@@ -58,7 +58,7 @@ Public Class AppareilTests
                 Assert.Equal(Res.Result1, test.resultat)
 
                 Start.Dispose()
-                Assert.True(appareil.thread2.Join(5000))
+                Assert.True(appareil.ThreadSolenoidManagement.Join(5000))
             End Sub)
     End Sub
 End Class

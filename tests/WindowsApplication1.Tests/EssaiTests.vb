@@ -92,7 +92,7 @@ Public Class EssaiTests
                 Next
                 ' The solenoid thread ends when the main window is disposed, as when the program closes.
                 Start.Dispose()
-                Assert.True(Formes.Form5.thread2.Join(5000))
+                Assert.True(Formes.Form5.ThreadSolenoidManagement.Join(5000))
             End Sub)
     End Sub
 
