@@ -242,8 +242,6 @@ Partial Public Class Start
 
             ' A blank 600x300 image replaces the previous test's graph.
             Dim bmp As New Bitmap(600, 300)
-            Dim g As Graphics = Graphics.FromImage(bmp)
-            g.Dispose()
             If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
             PictureBox2.Image = bmp
         End If
